@@ -1,0 +1,51 @@
+Partial Class frm_XRechnung
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txt_BT_85 As TextBox
+    Friend WithEvents txt_BT_83 As TextBox
+    Friend WithEvents txt_BT_84 As TextBox
+    Friend WithEvents txt_BT_59 As TextBox
+    Friend WithEvents Column4 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn1 As DataGridViewTextBoxColumn
+    Friend WithEvents txt_BT_112_Text As TextBox
+    Friend WithEvents txt_BT_110_Text As TextBox
+    Friend WithEvents txt_BT_109_Text As TextBox
+    Friend WithEvents txt_BT_022 As TextBox
+    Friend WithEvents txt_BT_136_Brutto As TextBox
+    Friend WithEvents txt_pauschaler_Nachlass As TextBox
+    Friend WithEvents txt_BT_136_Netto As TextBox
+    Friend WithEvents txt_BT_136_USt_Satz As TextBox
+    Friend WithEvents txt_BT_136_USt As TextBox
+    Friend WithEvents txt_BT_22 As TextBox
+    Friend WithEvents txt_BT_115_Text As TextBox
+    Friend WithEvents txt_BT_113_Text As TextBox
+    Friend WithEvents TextBox1 As TextBox
+    Friend WithEvents txt_BT_112 As TextBox
+    Friend WithEvents txt_BT_110 As TextBox
+    Friend WithEvents txt_BT_109 As TextBox
+    Friend WithEvents txt_BT_22_Betrag As TextBox
+    Friend WithEvents txt_BT_115 As TextBox
+    Friend WithEvents txt_BT_113 As TextBox
+    Friend WithEvents txt_Brutto_nach_Zuschlag As TextBox
+    Friend WithEvents SaveFileDialog1 As SaveFileDialog
+    Friend WithEvents OpenFileDialog1 As OpenFileDialog
+    Friend WithEvents cmd_Seller_speichern As Button
+    Friend WithEvents cmd_seller_öffnen As Button
+    Friend WithEvents ToolStrip1 As ToolStrip
+    Friend WithEvents NeuToolStripButton As ToolStripButton
+    Friend WithEvents ÖffnenToolStripButton As ToolStripButton
+    Friend WithEvents SpeichernToolStripButton As ToolStripButton
+    Friend WithEvents DruckenToolStripButton As ToolStripButton
+    Friend WithEvents toolStripSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents HilfeToolStripButton As ToolStripButton
+    Friend WithEvents txt_BT_40 As TextBox
+    Friend WithEvents Button1 As Button
+    Friend WithEvents ToolStripButton1 As ToolStripButton
+    Friend WithEvents ToolStripButton2 As ToolStripButton
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents txt_Pfad_Anlage As TextBox
+    Friend WithEvents cmd_Anlagen_hinzufügen As Button
+    Friend WithEvents txt_Dateiname As TextBox
+    Friend WithEvents txt_Anlage_löschen As Button
+    Friend WithEvents PrintDialog1 As PrintDialog
+End Class
