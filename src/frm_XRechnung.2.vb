@@ -234,8 +234,8 @@ ByVal e As System.Drawing.Printing.PrintPageEventArgs)
         ' are worked out from it.
         subXR_laden()
         subPflichtelemente()
-        subUStSätze_ermitteln()
-        subGrid_addieren()
+        subUStSätze2_ermitteln()
+        subGrid2_addieren()
     End Sub
 
 

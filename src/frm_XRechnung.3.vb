@@ -429,8 +429,8 @@ Partial Public Class frm_XRechnung
 
     Private Sub GridX_Details_RowsRemoved(sender As Object, e As DataGridViewRowsRemovedEventArgs)
         ' The tax rates are determined before the grid sums are added.
-        subUStSätze_ermitteln()
-        subGrid_addieren()
+        subUStSätze2_ermitteln()
+        subGrid2_addieren()
     End Sub
 
     Private Sub ToolStripButton2_Click(sender As Object, e As EventArgs) Handles ToolStripButton2.Click
