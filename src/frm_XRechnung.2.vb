@@ -246,6 +246,9 @@ ByVal e As System.Drawing.Printing.PrintPageEventArgs)
         PrintDialog1.PrinterSettings = PrintDocument1.PrinterSettings
         If PrintDialog1.ShowDialog = DialogResult.OK Then
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
+            ' Landscape from the first page on, and printed to the printer even after a preview.
+            PrintDocument1.DefaultPageSettings.Landscape = True
+            PrintDocument1.PrintController = New Printing.StandardPrintController
             PrintDocument1.Print()
         End If
 
