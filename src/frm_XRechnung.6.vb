@@ -31,28 +31,34 @@ Partial Public Class frm_XRechnung
         Return lstFelder
     End Function
 
+    ''' <summary>
+    ''' Zeigt den Dateidialog und gibt die gewählte Datei zurück, "" bei Abbruch.
+    ''' </summary>
+    Private Function fDateiwahl(dlgDatei As FileDialog, strFilter As String, strVorschlag As String) As String
+        dlgDatei.Filter = strFilter
+        dlgDatei.FileName = strVorschlag
+        If dlgDatei.ShowDialog = DialogResult.OK Then Return dlgDatei.FileName
+        Return ""
+    End Function
+
     Public Sub subXR_speichern()
-        SaveFileDialog1.Filter = "XML-Dateien (*.xml)|*.xml"
-        SaveFileDialog1.FileName = ""
-        If SaveFileDialog1.ShowDialog = DialogResult.OK Then subEingaben_speichern(SaveFileDialog1.FileName)
+        Dim strDatei As String = fDateiwahl(SaveFileDialog1, "XML-Dateien (*.xml)|*.xml", "")
+        If strDatei <> "" Then subEingaben_speichern(strDatei)
     End Sub
 
     Public Sub subXR_laden()
-        OpenFileDialog1.Filter = "XML-Dateien (*.xml)|*.xml"
-        OpenFileDialog1.FileName = ""
-        If OpenFileDialog1.ShowDialog = DialogResult.OK Then subEingaben_laden(OpenFileDialog1.FileName)
+        Dim strDatei As String = fDateiwahl(OpenFileDialog1, "XML-Dateien (*.xml)|*.xml", "")
+        If strDatei <> "" Then subEingaben_laden(strDatei)
     End Sub
 
     Public Sub subXSpeichern()
-        SaveFileDialog1.Filter = "XML-Dateien (*.xml)|*.xml"
-        SaveFileDialog1.FileName = "Grunddaten.xml"
-        If SaveFileDialog1.ShowDialog = DialogResult.OK Then subGrunddaten_speichern(SaveFileDialog1.FileName)
+        Dim strDatei As String = fDateiwahl(SaveFileDialog1, "XML-Dateien (*.xml)|*.xml", "Grunddaten.xml")
+        If strDatei <> "" Then subGrunddaten_speichern(strDatei)
     End Sub
 
     Public Sub subXladen()
-        OpenFileDialog1.Filter = "XML-Dateien (*.xml)|*.xml"
-        OpenFileDialog1.FileName = ""
-        If OpenFileDialog1.ShowDialog = DialogResult.OK Then subGrunddaten_laden(OpenFileDialog1.FileName)
+        Dim strDatei As String = fDateiwahl(OpenFileDialog1, "XML-Dateien (*.xml)|*.xml", "")
+        If strDatei <> "" Then subGrunddaten_laden(strDatei)
     End Sub
 
     Public Sub subEingaben_speichern(strDatei As String)
@@ -126,9 +132,8 @@ Partial Public Class frm_XRechnung
     End Sub
 
     Public Sub Anlagenpfad_ermitteln()
-        OpenFileDialog1.Filter = "PDF-Dateien (*.pdf)|*.pdf"
-        OpenFileDialog1.FileName = ""
-        If OpenFileDialog1.ShowDialog = DialogResult.OK Then subAnlage_übernehmen(OpenFileDialog1.FileName)
+        Dim strDatei As String = fDateiwahl(OpenFileDialog1, "PDF-Dateien (*.pdf)|*.pdf", "")
+        If strDatei <> "" Then subAnlage_übernehmen(strDatei)
     End Sub
 
     Public Sub subAnlage_übernehmen(strDatei As String)

@@ -2,7 +2,8 @@ Partial Public Class frm_XRechnung
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Zeilen des Ausdrucks: ein Feld ist eine Überschrift, mehr sind die Spalten einer Zeile. Felder mit Platzhalter werden weggelassen.
+    ''' Zeilen des Ausdrucks: ein Feld ist eine Überschrift, mehr sind die Spalten einer Zeile.
+    ''' Felder mit Platzhalter werden weggelassen.
     ''' </summary>
     Private Function fDruckzeilen() As List(Of String())
         Dim lstZeilen As New List(Of String())

@@ -57,11 +57,10 @@ Partial Public Class frm_XRechnung
     Public Sub subXRechnung_erstellen_neu()
         If Not XCheck() Then Exit Sub
 
-        SaveFileDialog1.Filter = "XML-Dateien (*.xml)|*.xml"
-        SaveFileDialog1.FileName = txt_BT_01.Text & ".xml"
-        If SaveFileDialog1.ShowDialog = DialogResult.OK Then
-            subXRechnung_schreiben(SaveFileDialog1.FileName)
-            MsgBox("Die XRechnung wurde gespeichert unter:" & vbNewLine & SaveFileDialog1.FileName)
+        Dim strDatei As String = fDateiwahl(SaveFileDialog1, "XML-Dateien (*.xml)|*.xml", txt_BT_01.Text & ".xml")
+        If strDatei <> "" Then
+            subXRechnung_schreiben(strDatei)
+            MsgBox("Die XRechnung wurde gespeichert unter:" & vbNewLine & strDatei)
         End If
     End Sub
 
