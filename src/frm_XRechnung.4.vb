@@ -159,6 +159,8 @@ Partial Public Class frm_XRechnung
     End Sub
     '--------------------------------------------- (Aufruf beim Löschen einer Zeile)
     Private Sub Grid_Details2_RowsRemoved(sender As Object, e As DataGridViewRowsRemovedEventArgs) Handles Grid_Details2.RowsRemoved
+        ' Closing the form empties the grids as they are disposed: there is nothing to recompute then.
+        If Disposing Then Exit Sub
         ' The rate rows are rebuilt before totalling, so the totals fall into the rates that are
         ' still in use.
         Call subUStSätze2_ermitteln()

@@ -44,4 +44,20 @@ Public Class StartTests
         Assert.False(frmKey.Visible)
     End Sub
 
+    <Fact>
+    Public Sub Schließen_des_Fensters_ohne_Fehler()
+        Dim frm = XRechnungTests.Vollständig()
+        Dim fehler As Exception = Nothing
+        AddHandler Application.ThreadException, Sub(o, e) fehler = e.Exception
+        Dim tmr As New Timer With {.Interval = 100}
+        AddHandler tmr.Tick, Sub()
+                                 tmr.Stop()
+                                 frm.Close()
+                             End Sub
+        tmr.Start()
+        Application.Run(frm)
+        Assert.Null(fehler)
+        Assert.True(frm.IsDisposed)
+    End Sub
+
 End Class
