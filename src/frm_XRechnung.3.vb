@@ -76,7 +76,7 @@ Partial Public Class frm_XRechnung
         If txt_BT_113.Text = "" Then
             txt_BT_113.Text = "BT-113 Abschlagszahlungen Brutto"
         Else
-            If IsNumeric(zahl(txt_BT_113.Text) = True) Then
+            If IsNumeric(zahl(txt_BT_113.Text)) = True Then
                 txt_BT_113.Text = Format(0 + zahl(txt_BT_113.Text), "#,##0.00")
             End If
         End If

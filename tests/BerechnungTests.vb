@@ -57,6 +57,15 @@ Public Class BerechnungTests
     End Sub
 
     <Fact>
+    Public Sub Abschlag_ohne_Zahl_lässt_Platzhalter_und_Zahlbetrag_stehen()
+        Dim frm = NeuesFormular()
+        Position(frm, 0, "Beratung", "1", "h - Stunde(n)", "1000", "0,19")
+        Auslösen(frm.txt_BT_113, "OnLeave", EventArgs.Empty)
+        Assert.Equal("BT-113 Abschlagszahlungen Brutto", frm.txt_BT_113.Text)
+        Assert.Equal("1.190,00", frm.txt_BT_115.Text)
+    End Sub
+
+    <Fact>
     Public Sub Satz_des_Nachlasses_muss_ein_Satz_der_Positionen_sein()
         Dim frm = NeuesFormular()
         Position(frm, 0, "Beratung", "1", "h - Stunde(n)", "1000", "0,19")
