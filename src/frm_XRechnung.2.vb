@@ -195,8 +195,8 @@ ByVal e As System.Drawing.Printing.PrintPageEventArgs)
         Loop Until (intYAxis + FontHeight > e.MarginBounds.Bottom) _
             Or (doctoprint.Offset > doctoprint.Text.GetUpperBound(0))
 
-        ' A further page is requested only while Offset is below the upper bound of Text.
-        If doctoprint.Offset < doctoprint.Text.GetUpperBound(0) Then
+        ' A further page is requested while Offset has not passed the upper bound of Text.
+        If doctoprint.Offset <= doctoprint.Text.GetUpperBound(0) Then
             e.HasMorePages = True
         Else 'This is the end of the document.
 
@@ -205,6 +205,7 @@ ByVal e As System.Drawing.Printing.PrintPageEventArgs)
             doctoprint.Offset = 0
 
         End If
+        printFont.Dispose()
     End Sub
 
     Public Sub subUStSätze_ermitteln()

@@ -42,9 +42,9 @@ Partial Public Class frm_XRechnung
             txt_BT_136_Brutto.Text = "BT_136 Zuschlag/Nachlass"
             txt_BT_136_USt.Text = "USt Betrag"
         Else
-            ' Tax and gross are only recalculated when the net text yields a number. Otherwise
-            ' both keep their previous text.
-            If IsNumeric(zahl(txt_BT_136_Netto.Text)) Then
+            ' Tax and gross are only recalculated when the net text yields a number and a rate
+            ' stands in place of the placeholder. Otherwise both keep their previous text.
+            If IsNumeric(zahl(txt_BT_136_Netto.Text)) And txt_BT_136_USt_Satz.Text <> "USt-Satz" Then
                 If Strings.Right(txt_BT_136_USt_Satz.Text, 1) = "%" Then
                     txt_BT_136_USt.Text = (Format(Rund(zahl(txt_BT_136_Netto.Text) * ProzentZahl(txt_BT_136_USt_Satz.Text)), "#,##0.00"))
                     txt_BT_136_Brutto.Text = (Format(0 + zahl(txt_BT_136_Netto.Text) + zahl(txt_BT_136_USt.Text), "#,##0.00"))

@@ -82,6 +82,8 @@ Partial Public Class frm_XRechnung
             sngY += sngZeile
         Next
         e.HasMorePages = intErste + intProSeite < lstZeilen.Count
+        fntText.Dispose()
+        fntFett.Dispose()
     End Sub
 
 End Class

@@ -69,6 +69,7 @@ Public Class BerechnungTests
     Public Sub Satz_des_Nachlasses_muss_ein_Satz_der_Positionen_sein()
         Dim frm = NeuesFormular()
         Position(frm, 0, "Beratung", "1", "h - Stunde(n)", "1000", "0,19")
+        Eingeben(frm.txt_BT_136_Netto, "-100")
         Dim lstTexte = Meldungen(Sub() Eingeben(frm.txt_BT_136_USt_Satz, "7%"))
         Assert.Single(lstTexte)
         Assert.Equal("USt-Satz", frm.txt_BT_136_USt_Satz.Text)
