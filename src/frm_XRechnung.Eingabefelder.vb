@@ -9,7 +9,7 @@ Partial Public Class frm_XRechnung
 
         ' The placeholder text is skipped, so it never triggers the rate check.
         If txt_BT_136_USt_Satz.Text <> "USt-Satz" Then
-            Dim r As Single
+            Dim sngSatz As Single
             ' The upper bound is Count - 2, so the last grid row is never compared. With fewer
             ' than two rows the loop does not run, counter stays 0, and any entered rate is
             ' rejected.
@@ -19,9 +19,9 @@ Partial Public Class frm_XRechnung
                         counter = counter + 1
                     End If
                 Else
-                    Dim t As Single = zahl(txt_BT_136_USt_Satz.Text)
-                    r = ProzentZahl(Grid_Summen2.Rows(i).Cells(0).Value)
-                    If t = r Then
+                    Dim sngEingabe As Single = zahl(txt_BT_136_USt_Satz.Text)
+                    sngSatz = ProzentZahl(Grid_Summen2.Rows(i).Cells(0).Value)
+                    If sngEingabe = sngSatz Then
                         counter = counter + 1
                     End If
 
@@ -445,8 +445,7 @@ Partial Public Class frm_XRechnung
         ' Items are added in the same order as the rows of strZahlungsbedingungen, so
         ' SelectedIndex doubles as the row index. Sorting or inserting items breaks that mapping.
         ' With no selection the index is -1, and the array access throws.
-        Dim iLen As Integer = cmb_BT_20.SelectedIndex
-        cmb_BT_20.Tag = strZahlungsbedingungen(iLen, 1)
+        cmb_BT_20.Tag = strZahlungsbedingungen(cmb_BT_20.SelectedIndex, 1)
     End Sub
 
 
@@ -500,8 +499,8 @@ Partial Public Class frm_XRechnung
         With cmb_BT_20
             ' UBound on the two-dimensional array gives the first dimension (14), so 15 items are
             ' added. Items are appended without clearing, so a second call lists every term twice.
-            For intLen = 0 To UBound(strZahlungsbedingungen)
-                .Items.Add(strZahlungsbedingungen(intLen, 0))
+            For intZeile = 0 To UBound(strZahlungsbedingungen)
+                .Items.Add(strZahlungsbedingungen(intZeile, 0))
             Next
         End With
         ' Setting index 0 raises SelectedIndexChanged, so cmb_BT_20.Tag holds the code of the

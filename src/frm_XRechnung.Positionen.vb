@@ -5,13 +5,13 @@ Partial Public Class frm_XRechnung
         Dim row As Short
         Dim cell As Short
         Dim value As String
-        Dim X1, X2, X3 As Double
+        Dim dblNetto, dblSteuer, dblBrutto As Double
 
         If TypeOf Grid_Details2.Rows(e.RowIndex).Cells(e.ColumnIndex) Is DataGridViewComboBoxCell Then
             Dim CB As DataGridViewComboBoxCell = CType(Grid_Details2.Rows(e.RowIndex).Cells(e.ColumnIndex), DataGridViewComboBoxCell)
             If Grid_Details2.Rows(e.RowIndex).Cells(e.ColumnIndex).Value <> "" Then
-                Dim X As Integer = CB.Items.IndexOf(CB.Value)
-                Grid_Details2.Rows(e.RowIndex).Cells(8).Value = tblEinheiten(X, 1)      'Einheit übertragen
+                Dim intEinheit As Integer = CB.Items.IndexOf(CB.Value)
+                Grid_Details2.Rows(e.RowIndex).Cells(8).Value = tblEinheiten(intEinheit, 1)      'Einheit übertragen
             End If
         End If
 
@@ -42,15 +42,15 @@ Partial Public Class frm_XRechnung
             End If
 
             'Berechnung von: Netto, Steuer, Brutto
-            X1 = mod_XRechnung.Rund(zahl(Grid_Details2.Rows(row).Cells(1).Value) * zahl(Grid_Details2.Rows(row).Cells(3).Value))    'Menge * Einzelpreis
-            X2 = mod_XRechnung.Rund(X1 * ProzentZahl(Grid_Details2.Rows(row).Cells(4).Value))                                   'Netto * USt in %
-            X3 = X1 + X2
+            dblNetto = mod_XRechnung.Rund(zahl(Grid_Details2.Rows(row).Cells(1).Value) * zahl(Grid_Details2.Rows(row).Cells(3).Value))    'Menge * Einzelpreis
+            dblSteuer = mod_XRechnung.Rund(dblNetto * ProzentZahl(Grid_Details2.Rows(row).Cells(4).Value))                                   'Netto * USt in %
+            dblBrutto = dblNetto + dblSteuer
 
-            Grid_Details2.Rows(row).Cells(5).Value = Format(X1, "#,##0.00")
+            Grid_Details2.Rows(row).Cells(5).Value = Format(dblNetto, "#,##0.00")
 
-            Grid_Details2.Rows(row).Cells(6).Value = Format(X2, "#,##0.00")
+            Grid_Details2.Rows(row).Cells(6).Value = Format(dblSteuer, "#,##0.00")
 
-            Grid_Details2.Rows(row).Cells(7).Value = Format(X3, "#,##0.00")
+            Grid_Details2.Rows(row).Cells(7).Value = Format(dblBrutto, "#,##0.00")
 
             Call subGrid2_addieren()
 
@@ -65,7 +65,7 @@ Partial Public Class frm_XRechnung
     ''' </summary>
     Sub subGrid2_addieren()
         Dim row, i As Integer
-        Dim dblSumGesamt, X2, dblSumBrutto, dblSumSteuer, dblSumIST, dblSumUST As Double
+        Dim dblSumGesamt, dblBrutto, dblSumBrutto, dblSumSteuer, dblSumIST, dblSumUST As Double
         Dim sngUSt As Single
 
         If Grid_Summen2.Rows.Count > 0 Then
@@ -85,9 +85,9 @@ Partial Public Class frm_XRechnung
             dblSumGesamt += dblSumIST
             dblSumSteuer += dblSumUST
 
-            X2 = zahl(Grid_Details2.Rows(row).Cells(7).Value)
+            dblBrutto = zahl(Grid_Details2.Rows(row).Cells(7).Value)
 
-            dblSumBrutto += X2
+            dblSumBrutto += dblBrutto
 
             'Suchen der USt.-Prozente und dann den betroffenen Wert addieren.
             For i = 0 To Grid_Summen2.Rows.Count - 2
@@ -201,7 +201,7 @@ Partial Public Class frm_XRechnung
         Dim row As Short
         Dim cell As Short
         Dim value As String
-        Dim X1, X2, X3 As Double
+        Dim dblNetto, dblSteuer, dblBrutto As Double
 
         If TypeOf Grid_Details2.Rows(e.RowIndex).Cells(e.ColumnIndex) Is DataGridViewComboBoxCell Then
             Dim CB As DataGridViewComboBoxCell = CType(Grid_Details2.Rows(e.RowIndex).Cells(e.ColumnIndex), DataGridViewComboBoxCell)
@@ -209,8 +209,8 @@ Partial Public Class frm_XRechnung
                 ' The position of the chosen item in the combo list is used as the row in
                 ' tblEinheiten, so tblEinheiten must list the units in the same order as the combo
                 ' items. Column 1 of that row goes into column 8.
-                Dim X As Integer = CB.Items.IndexOf(CB.Value)
-                Grid_Details2.Rows(e.RowIndex).Cells(8).Value = tblEinheiten(X, 1)      'Einheit übertragen
+                Dim intEinheit As Integer = CB.Items.IndexOf(CB.Value)
+                Grid_Details2.Rows(e.RowIndex).Cells(8).Value = tblEinheiten(intEinheit, 1)      'Einheit übertragen
             End If
         End If
 
@@ -244,15 +244,15 @@ Partial Public Class frm_XRechnung
             End If
 
             'Berechnung von: Netto, Steuer, Brutto
-            X1 = mod_XRechnung.Rund(zahl(Grid_Details2.Rows(row).Cells(1).Value) * zahl(Grid_Details2.Rows(row).Cells(3).Value)) 'Menge * Einzelpreis
-            X2 = mod_XRechnung.Rund(X1 * ProzentZahl(Grid_Details2.Rows(row).Cells(4).Value))                                   'Netto * USt in %
-            X3 = X1 + X2
+            dblNetto = mod_XRechnung.Rund(zahl(Grid_Details2.Rows(row).Cells(1).Value) * zahl(Grid_Details2.Rows(row).Cells(3).Value)) 'Menge * Einzelpreis
+            dblSteuer = mod_XRechnung.Rund(dblNetto * ProzentZahl(Grid_Details2.Rows(row).Cells(4).Value))                                   'Netto * USt in %
+            dblBrutto = dblNetto + dblSteuer
 
-            Grid_Details2.Rows(row).Cells(5).Value = Format(X1, "#,##0.00")
+            Grid_Details2.Rows(row).Cells(5).Value = Format(dblNetto, "#,##0.00")
 
-            Grid_Details2.Rows(row).Cells(6).Value = Format(X2, "#,##0.00")
+            Grid_Details2.Rows(row).Cells(6).Value = Format(dblSteuer, "#,##0.00")
 
-            Grid_Details2.Rows(row).Cells(7).Value = Format(X3, "#,##0.00")
+            Grid_Details2.Rows(row).Cells(7).Value = Format(dblBrutto, "#,##0.00")
 
             Call subGrid2_addieren()
 

@@ -68,23 +68,23 @@ Partial Public Class frm_XRechnung
         tblEinheiten(25, 1) = "MTQ"
 
         'Farbe für TabControl1 festlegen
-        Dim intTäler As Integer
+        Dim intZähler As Integer
 
         ' Colours tab pages 0 to 6, so TabControl1 must have at least seven pages.
-        For intTäler = 0 To 6
-            TabControl1.TabPages(intTäler).BackColor = Color.PeachPuff
+        For intZähler = 0 To 6
+            TabControl1.TabPages(intZähler).BackColor = Color.PeachPuff
         Next
 
         ' Columns 0 to 2 keep their default alignment and columns 3 to 7 are right-aligned, both
         ' cells and headers.
-        For intTäler = 0 To 7
-            If intTäler > 2 Then Grid_Details2.Columns.Item(intTäler).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-            If intTäler > 2 Then Grid_Details2.Columns(intTäler).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleRight
+        For intZähler = 0 To 7
+            If intZähler > 2 Then Grid_Details2.Columns.Item(intZähler).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+            If intZähler > 2 Then Grid_Details2.Columns(intZähler).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleRight
         Next
 
-        For intTäler = 1 To 2
-            Grid_Summen2.Columns.Item(intTäler).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-            Grid_Summen2.Columns(intTäler).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleRight
+        For intZähler = 1 To 2
+            Grid_Summen2.Columns.Item(intZähler).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+            Grid_Summen2.Columns(intZähler).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleRight
         Next
 
         ' Columns 5 to 8 are read-only, so Grid_Details2 needs at least nine columns.
@@ -176,23 +176,23 @@ ByVal e As System.Drawing.Printing.PrintPageEventArgs)
         Dim FontHeight As Single = _
             printFont.GetHeight(e.Graphics)
 
-        Dim intYAxis As Single
-        Dim intXAxis As Single
+        Dim sngYAxis As Single
+        Dim sngXAxis As Single
 
-        intXAxis = e.MarginBounds.Left
-        intYAxis = e.MarginBounds.Top
+        sngXAxis = e.MarginBounds.Left
+        sngYAxis = e.MarginBounds.Top
 
         ' PageNumber is counted up here and not reset in this handler.
         doctoprint.PageNumber += 1
         Do
             'Print the line
             e.Graphics.DrawString(doctoprint.Text(doctoprint.Offset), _
-                    printFont, System.Drawing.Brushes.Black, intXAxis, intYAxis)
+                    printFont, System.Drawing.Brushes.Black, sngXAxis, sngYAxis)
 
             doctoprint.Offset += 1
-            intYAxis += FontHeight
+            sngYAxis += FontHeight
 
-        Loop Until (intYAxis + FontHeight > e.MarginBounds.Bottom) _
+        Loop Until (sngYAxis + FontHeight > e.MarginBounds.Bottom) _
             Or (doctoprint.Offset > doctoprint.Text.GetUpperBound(0))
 
         ' A further page is requested while Offset has not passed the upper bound of Text.
