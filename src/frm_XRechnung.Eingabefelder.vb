@@ -48,7 +48,7 @@ Partial Public Class frm_XRechnung
                 If Strings.Right(txt_BT_136_USt_Satz.Text, 1) = "%" Then
                     txt_BT_136_USt.Text = (Format(Rund(zahl(txt_BT_136_Netto.Text) * ProzentZahl(txt_BT_136_USt_Satz.Text)), "#,##0.00"))
                     txt_BT_136_Brutto.Text = (Format(0 + zahl(txt_BT_136_Netto.Text) + zahl(txt_BT_136_USt.Text), "#,##0.00"))
-                    txt_BT_136_USt_Satz.Text = Format(ProzentZahl(txt_BT_136_USt_Satz.Text) * 1, "#0.00%")
+                    txt_BT_136_USt_Satz.Text = Format(ProzentZahl(txt_BT_136_USt_Satz.Text), "#0.00%")
                 Else
                     txt_BT_136_USt.Text = (Format(Rund(zahl(txt_BT_136_Netto.Text) * ProzentZahl(txt_BT_136_USt_Satz.Text) * 100), "#,##0.00"))
                     txt_BT_136_Brutto.Text = (Format(0 + zahl(txt_BT_136_Netto.Text) + zahl(txt_BT_136_USt.Text), "#,##0.00"))

@@ -33,11 +33,11 @@ Partial Public Class frm_XRechnung
             Exit Sub
         Else
             If (cell = 1) Then
-                Grid_Details2.Rows(row).Cells(cell).Value = Format(CDbl(value) * 1, "#,##0.0000")
+                Grid_Details2.Rows(row).Cells(cell).Value = Format(CDbl(value), "#,##0.0000")
             ElseIf (cell = 3) Then
-                Grid_Details2.Rows(row).Cells(cell).Value = Format(CDbl(value) * 1, "#,##0.00")
+                Grid_Details2.Rows(row).Cells(cell).Value = Format(CDbl(value), "#,##0.00")
             ElseIf (cell = 4) Then
-                Grid_Details2.Rows(row).Cells(cell).Value = Format(CDbl(value) * 1, "##0.00%")
+                Grid_Details2.Rows(row).Cells(cell).Value = Format(CDbl(value), "##0.00%")
                 subUStSätze2_ermitteln()
             End If
 
@@ -94,17 +94,17 @@ Partial Public Class frm_XRechnung
                 ' A row only counts toward a rate total if its rate matches a row in Grid_Summen2.
                 ' It always counts toward the overall totals.
                 If (sngUSt = ProzentZahl(Grid_Summen2.Rows(i).Cells(0).Value)) Then
-                    dblSumIST = 0 + zahl(Grid_Summen2.Rows(i).Cells(1).Value) + zahl(dblSumIST)
-                    Grid_Summen2.Rows(i).Cells(1).Value = Format(dblSumIST * 1, "##,##0.00")
+                    dblSumIST = 0 + zahl(Grid_Summen2.Rows(i).Cells(1).Value) + dblSumIST
+                    Grid_Summen2.Rows(i).Cells(1).Value = Format(dblSumIST, "##,##0.00")
                     dblSumIST = 0 + zahl(Grid_Summen2.Rows(i).Cells(2).Value) + dblSumUST
-                    Grid_Summen2.Rows(i).Cells(2).Value = Format(dblSumIST * 1, "##,##0.00")
+                    Grid_Summen2.Rows(i).Cells(2).Value = Format(dblSumIST, "##,##0.00")
                 End If
             Next
 
         Next
 
         lbl_Netto_2.Text = Format(dblSumGesamt, "##,##0.00")
-        lbl_USt_2.Text = Format(dblSumSteuer * 1, "##,##0.00")
+        lbl_USt_2.Text = Format(dblSumSteuer, "##,##0.00")
         lbl_Brutto_2.Text = Format(dblSumBrutto, "##,##0.00")
 
         ' The overall totals are copied into BT-109, BT-110 and BT-112 only after the labels are
@@ -232,14 +232,14 @@ Partial Public Class frm_XRechnung
             Exit Sub
         Else
             If (cell = 1) Then
-                Grid_Details2.Rows(row).Cells(cell).Value = Format(CDbl(value) * 1, "#,##0.0000")
+                Grid_Details2.Rows(row).Cells(cell).Value = Format(CDbl(value), "#,##0.0000")
             ElseIf (cell = 3) Then
-                Grid_Details2.Rows(row).Cells(cell).Value = Format(CDbl(value) * 1, "#,##0.00")
+                Grid_Details2.Rows(row).Cells(cell).Value = Format(CDbl(value), "#,##0.00")
             ElseIf (cell = 4) Then
                 ' A rate entered as 0,19 is shown as 19,00%. The rate rows are rebuilt here,
                 ' before subGrid2_addieren runs, so a new rate already has its own row in
                 ' Grid_Summen2.
-                Grid_Details2.Rows(row).Cells(cell).Value = Format(CDbl(value) * 1, "##0.00%")
+                Grid_Details2.Rows(row).Cells(cell).Value = Format(CDbl(value), "##0.00%")
                 subUStSätze2_ermitteln()
             End If
 

@@ -298,7 +298,7 @@ ByVal e As System.Drawing.Printing.PrintPageEventArgs)
                 txt_BT_136_USt.Text = Format(Rund(zahl(Me.txt_BT_136_Netto.Text) * ProzentZahl(txt_BT_136_USt_Satz.Text)), "#,##0.00")
                 txt_BT_136_Brutto.Text = Format(0 + zahl(Me.txt_BT_136_Netto.Text) + zahl(Me.txt_BT_136_USt.Text), "#,##0.00")
                 ' Net is reformatted last, after VAT and gross have been computed from it.
-                txt_BT_136_Netto.Text = Format(zahl(0 + zahl(Me.txt_BT_136_Netto.Text)), "#,##0.00")
+                txt_BT_136_Netto.Text = Format(0 + zahl(Me.txt_BT_136_Netto.Text), "#,##0.00")
 
             End If
         End If
